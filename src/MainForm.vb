@@ -28,6 +28,7 @@ Public Class MainForm
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
 
+        NotifyIcon1.Visible = False
         Me.Close()
 
 

@@ -69,4 +69,15 @@ Public Class JobTests
                End Sub)
     End Sub
 
+    <Fact>
+    Sub Job14_Exit_closes_the_program_and_takes_the_tray_icon_away()
+        UI.Run(Sub()
+                   Dim main = MyProject.Forms.MainForm
+                   main.Show()
+                   main.ExitToolStripMenuItem.PerformClick()
+                   Assert.True(main.IsDisposed)
+                   Assert.False(main.NotifyIcon1.Visible)
+               End Sub)
+    End Sub
+
 End Class
