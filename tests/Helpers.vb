@@ -13,6 +13,7 @@ Imports Xunit
 Module UI
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private ReadOnly Worker As Thread = StartWorker()
+    Private ReadOnly Waiting As New List(Of Windows.Forms.Timer)
 
     Private Function StartWorker() As Thread
         Dim t As New Thread(Sub()
@@ -37,6 +38,7 @@ Module UI
                          Next
                          SaveSetting(AppName, "LinkString", "MaxLink", "0")
                          DeleteSetting(AppName, "LinkString")
+                         Waiting.ForEach(Sub(t) t.Stop())
                          StartFlg = False
                          ViewFlg = True
                          body()
@@ -68,6 +70,7 @@ Module UI
     ''' <summary>Once a form that fits shows, hands it to the user's action (e.g. closing it).</summary>
     Sub WhenShown(fits As Func(Of Form, Boolean), act As Action(Of Form))
         Dim t As New Windows.Forms.Timer() With {.Interval = 50}
+        Waiting.Add(t)
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                                    If f.Visible AndAlso fits(f) Then
@@ -78,6 +81,45 @@ Module UI
                                Next
                            End Sub
         t.Start()
+    End Sub
+
+    ''' <summary>Once a message box shows, keeps its text and presses its button, as a user would.</summary>
+    Function AnswerMessageBox() As List(Of String)
+        Dim texts As New List(Of String)
+        WhenShown(Function(f) f.GetType().Name = "MessageBoxForm",
+                  Sub(f)
+                      texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                      f.Controls.OfType(Of Button)().First().PerformClick()
+                  End Sub)
+        Return texts
+    End Function
+
+    Sub Mouse(tab As Switch1, handler As String, x As Integer, y As Integer, Optional button As MouseButtons = MouseButtons.Left)
+        Fire(tab, handler, New MouseEventArgs(button, 1, x, y, 0))
+    End Sub
+
+    ''' <summary>Lets a tab's Timer1 run until the tab has come to rest.</summary>
+    Sub Settle(tab As Switch1)
+        For i = 1 To 50
+            If Not tab.Timer1.Enabled Then Exit For
+            Fire(tab, "Timer1_Tick")
+        Next
+    End Sub
+
+    ''' <summary>Drags a closed tab's icon left until the tab is fully open, then releases it.</summary>
+    Sub SlideOpen(tab As Switch1)
+        Mouse(tab, "Ex_MouseDown", 100, 10)
+        Mouse(tab, "Ev_MouseMove", 60, 10)
+        Mouse(tab, "Ev_MouseMove", 0, 10)
+        Mouse(tab, "Ev_MouseUp", 0, 10)
+    End Sub
+
+    ''' <summary>Pushes a closed tab right past its closed spot and releases it, which launches.</summary>
+    Sub Launch(tab As Switch1)
+        Mouse(tab, "Ex_MouseDown", 10, 10)
+        Mouse(tab, "Ev_MouseMove", 30, 10)
+        Mouse(tab, "Ev_MouseUp", 30, 10)
+        Settle(tab)
     End Sub
 
     Function Tabs() As List(Of Switch1)
