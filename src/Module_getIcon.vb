@@ -14,6 +14,10 @@ Module Module_getIcon
     ''' </summary>
     Private Declare Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfo" (ByVal pszPath As String, ByVal dwFileAttributes As Int32, ByRef psfi As SHFILEINFO, ByVal cbFileInfo As Int32, ByVal uFlags As Int32) As IntPtr
 
+    <DllImport("user32.dll")> _
+    Private Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
+    End Function
+
     Private Const SHGFI_ICON As Int32 = &H100                      'アイコンの取得
     Private Const SHGFI_SMALLICON As Int32 = &H1                   '小さいサイズを指定
     Private Const SHGFI_LARGEICON As Int32 = &H0                   '大きいサイズを指定
@@ -65,11 +69,17 @@ Module Module_getIcon
                     WorkBl = False
 
                 Else
-                    If My.Computer.Network.Ping(Split(wFileName, "\")(2)) = False Then
-                        getIcon = SystemIcons.Exclamation.ToBitmap
+                    ' A host name that does not resolve makes Ping throw; it is unreachable too.
+                    Try
+                        If My.Computer.Network.Ping(Split(wFileName, "\")(2)) = False Then
+                            getIcon = SystemIcons.Exclamation.ToBitmap
 
+                            WorkBl = False
+                        End If
+                    Catch ex As Exception
+                        getIcon = SystemIcons.Exclamation.ToBitmap
                         WorkBl = False
-                    End If
+                    End Try
 
                 End If
             End If
@@ -86,6 +96,8 @@ Module Module_getIcon
                 Ret = SHGetFileInfo(wFileName, 0, fInfo, Marshal.SizeOf(fInfo), SHGFI_ICON)
 
                 getIcon = Icon.FromHandle(fInfo.hIcon).ToBitmap
+                ' The shell's icon handle is ours to free once it is copied.
+                DestroyIcon(fInfo.hIcon)
 
             Catch ex As Exception
                 getIcon = SystemIcons.Question.ToBitmap

@@ -279,6 +279,8 @@ Public Class JobTests
                    Assert.True(SameImage(Global.SlideLauncherTouchFree.My.Resources.IconView, getIcon("ViewSwitch")))
                    Assert.True(SameImage(Question(), getIcon("")))
                    Assert.True(SameImage(Question(), getIcon(GetType(JobTests).Assembly.Location)))
+                   ' A share whose host does not resolve gives the exclamation icon.
+                   Assert.True(SameImage(SystemIcons.Exclamation.ToBitmap(), getIcon("\\no-such-host.invalid\share\a.exe")))
                End Sub)
     End Sub
 
