@@ -363,7 +363,12 @@ Public Class Switch1
       If e.Data.GetDataPresent(DataFormats.Text) Then
          'テキストがドロップされた場合
          file = e.Data.GetData(DataFormats.Text)
-         TmpCmdRec(0) = Split(file, "/")(2)
+         ' A URL's host is the title; text with fewer than two "/" is its own title.
+         If UBound(Split(file, "/")) >= 2 Then
+            TmpCmdRec(0) = Split(file, "/")(2)
+         Else
+            TmpCmdRec(0) = file
+         End If
 
       End If
       If file <> "" Then

@@ -225,6 +225,9 @@ Public Class JobTests
                    Fire(tab, "Ex_DragDrop", New DragEventArgs(New DataObject(DataFormats.Text, "https://example.org/news/"), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
                    Assert.Equal("example.org,https://example.org/news/,100,110,0", CmdRec(0))
                    Assert.Equal("example.org", tab.lbl_Title.Text)
+                   ' Text that is no URL becomes both the command and the title.
+                   Fire(tab, "Ex_DragDrop", New DragEventArgs(New DataObject(DataFormats.Text, "notes"), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
+                   Assert.Equal("notes,notes,100,110,0", CmdRec(0))
                End Sub)
     End Sub
 
