@@ -163,6 +163,7 @@ Public Class Switch1
 
                            ' アプリケーションを起動する
                            p.Start()
+                           p.Dispose()
                         End If
                      End If
                   Catch ex As Exception
@@ -553,7 +554,7 @@ Public Class Switch1
             End If
          End If
 
-         If Math.Abs(Me.Top - TargetTop) < 1 Then
+         If Math.Abs(Me.Top - TargetTop) <= 1 Then
             Me.Top = TargetTop
          Else
             ' Ease toward TargetTop by 20% of the distance, or by half once 20% is 5 px or less.
