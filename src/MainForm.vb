@@ -48,6 +48,9 @@ Public Class MainForm
 
         If SplashScreen1.Visible = False Then
             SplashScreen1.ShowDialog()
+            ' A closed dialog is kept, and its Load would add the title to the notice again; the
+            ' next Version gets a new About box.
+            SplashScreen1.Dispose()
         End If
 
     End Sub

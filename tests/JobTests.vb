@@ -262,11 +262,17 @@ Public Class JobTests
                    Fire(main, "ContextMenuStrip1_Opening", New ComponentModel.CancelEventArgs())
                    Assert.True(main.VersionToolStripMenuItem.Enabled)
                    Dim about As SplashScreen1 = Nothing
-                   UI.WhenShown(Function(f) TypeOf f Is SplashScreen1, Sub(f)
-                                                                           about = DirectCast(f, SplashScreen1)
-                                                                           Fire(about, "Label1_Click")
-                                                                       End Sub)
-                   main.VersionToolStripMenuItem.PerformClick()
+                   Dim notices As New List(Of String)
+                   For i = 1 To 2
+                       UI.WhenShown(Function(f) TypeOf f Is SplashScreen1, Sub(f)
+                                                                               about = DirectCast(f, SplashScreen1)
+                                                                               notices.Add(about.Copyright2.Text)
+                                                                               Fire(about, "Label1_Click")
+                                                                           End Sub)
+                       main.VersionToolStripMenuItem.PerformClick()
+                   Next
+                   ' Shown again, the notice still names the title once.
+                   Assert.Equal(notices(0), notices(1))
                    Dim info = MyProject.Application.Info
                    Assert.Equal(info.Title, about.ApplicationTitle.Text)
                    Assert.Equal(String.Format("バージョン {0}.{1:00}", info.Version.Major, info.Version.Minor), about.Version.Text)
