@@ -17,7 +17,7 @@ Module Module_Start
     Dim SetupFilePath As String = My.Application.Info.DirectoryPath & "\Setup.ini"
 
     Public Sub main()
-        Dim wWk() As String
+        Dim wFields() As String
 
         Dim wTitle As String = ""
         Dim wCmd As String = ""
@@ -39,21 +39,21 @@ Module Module_Start
 
                 ' Requires at least five comma-separated fields, so titles and commands cannot
                 ' contain commas.
-                wWk = Split(CmdRec(i), ",")
+                wFields = Split(CmdRec(i), ",")
 
-                wTitle = wWk(0)
-                wCmd = wWk(1)
+                wTitle = wFields(0)
+                wCmd = wFields(1)
 
                 ' Landscape uses field 2 and portrait uses field 3. getCmdRec_TOP must apply the
                 ' same test.
                 If Screen.PrimaryScreen.WorkingArea.Width > Screen.PrimaryScreen.WorkingArea.Height Then
-                    wTop = wWk(2)
+                    wTop = wFields(2)
                 Else
-                    wTop = wWk(3)
+                    wTop = wFields(3)
                 End If
 
-                If IsNumeric(wWk(4)) Then
-                    wColor = wWk(4)
+                If IsNumeric(wFields(4)) Then
+                    wColor = wFields(4)
                 Else
                     wColor = 0
                 End If
