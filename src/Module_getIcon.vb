@@ -39,7 +39,7 @@ Module Module_getIcon
 
 
         ' This is the default result, kept when the file name is empty.
-        getIcon = New Drawing.Bitmap(SystemIcons.Question.ToBitmap)
+        getIcon = SystemIcons.Question.ToBitmap
 
         ' "ViewSwitch" is a reserved name that maps to a built-in icon rather than a file.
         If wFileName = "ViewSwitch" Then
@@ -48,15 +48,14 @@ Module Module_getIcon
         End If
 
         Dim fInfo As SHFILEINFO = New SHFILEINFO()
-        Dim Ret As IntPtr
         Dim wName As String
         
         wName = getExecName(wFileName)
 
         'オプション処理用
-        Dim WorkBl As Boolean
+        Dim AskShell As Boolean
 
-        WorkBl = True
+        AskShell = True
         If wFileName <> "" Then
             ' For UNC paths the host is checked first, so an unreachable share gives the
             ' exclamation icon without touching the shell. For "\\srv\share\a.exe", Split gives
@@ -66,7 +65,7 @@ Module Module_getIcon
                 If My.Computer.Network.IsAvailable = False Then
                     getIcon = SystemIcons.Exclamation.ToBitmap
 
-                    WorkBl = False
+                    AskShell = False
 
                 Else
                     ' A host name that does not resolve makes Ping throw; it is unreachable too.
@@ -74,26 +73,26 @@ Module Module_getIcon
                         If My.Computer.Network.Ping(Split(wFileName, "\")(2)) = False Then
                             getIcon = SystemIcons.Exclamation.ToBitmap
 
-                            WorkBl = False
+                            AskShell = False
                         End If
                     Catch ex As Exception
                         getIcon = SystemIcons.Exclamation.ToBitmap
-                        WorkBl = False
+                        AskShell = False
                     End Try
 
                 End If
             End If
         Else
-            WorkBl = False
+            AskShell = False
         End If
 
-        If WorkBl = True Then
+        If AskShell = True Then
 
             Try
 
                 ' Large icon, since SHGFI_SMALLICON is not set. Any exception while converting the
                 ' returned handle falls back to the question icon.
-                Ret = SHGetFileInfo(wFileName, 0, fInfo, Marshal.SizeOf(fInfo), SHGFI_ICON)
+                SHGetFileInfo(wFileName, 0, fInfo, Marshal.SizeOf(fInfo), SHGFI_ICON)
 
                 getIcon = Icon.FromHandle(fInfo.hIcon).ToBitmap
                 ' The shell's icon handle is ours to free once it is copied.
