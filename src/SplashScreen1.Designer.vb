@@ -31,7 +31,7 @@ Partial Class SplashScreen1
         Me.ApplicationTitle = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.Campany = New System.Windows.Forms.Label()
+        Me.Company = New System.Windows.Forms.Label()
         Me.Copyright2 = New System.Windows.Forms.Label()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -93,16 +93,16 @@ Partial Class SplashScreen1
         Me.PictureBox1.TabIndex = 3
         Me.PictureBox1.TabStop = False
         '
-        'Campany
+        'Company
         '
-        Me.Campany.AutoSize = True
-        Me.Campany.BackColor = System.Drawing.Color.Transparent
-        Me.Campany.Font = New System.Drawing.Font("メイリオ", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Campany.Location = New System.Drawing.Point(151, 270)
-        Me.Campany.Name = "Campany"
-        Me.Campany.Size = New System.Drawing.Size(78, 23)
-        Me.Campany.TabIndex = 4
-        Me.Campany.Text = "Company"
+        Me.Company.AutoSize = True
+        Me.Company.BackColor = System.Drawing.Color.Transparent
+        Me.Company.Font = New System.Drawing.Font("メイリオ", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Company.Location = New System.Drawing.Point(151, 270)
+        Me.Company.Name = "Company"
+        Me.Company.Size = New System.Drawing.Size(78, 23)
+        Me.Company.TabIndex = 4
+        Me.Company.Text = "Company"
         '
         'Copyright2
         '
@@ -123,7 +123,7 @@ Partial Class SplashScreen1
         Me.ClientSize = New System.Drawing.Size(483, 335)
         Me.ControlBox = False
         Me.Controls.Add(Me.Copyright2)
-        Me.Controls.Add(Me.Campany)
+        Me.Controls.Add(Me.Company)
         Me.Controls.Add(Me.Version)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.Copyright)
@@ -144,7 +144,7 @@ Partial Class SplashScreen1
     End Sub
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Campany As System.Windows.Forms.Label
+    Friend WithEvents Company As System.Windows.Forms.Label
     Friend WithEvents Copyright2 As System.Windows.Forms.Label
 
 End Class

@@ -17,7 +17,7 @@ Public NotInheritable Class SplashScreen1
         Copyright.Text = My.Application.Info.Copyright
 
         ' 会社名
-        Campany.Text = My.Application.Info.CompanyName
+        Company.Text = My.Application.Info.CompanyName
 
         ' 著作権表記
         Copyright2.Text = ApplicationTitle.Text & Copyright2.Text

@@ -19,7 +19,7 @@ Public Class Switch1
    Const LimitCnt As Integer = 5
 
    '初期起動時の設定
-   Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+   Private Sub Switch1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
       ' SwitchMode is 0 here, so only Case 0 runs.
       SwitchMode = 0
       SwitchValue = 0
@@ -100,7 +100,7 @@ Public Class Switch1
    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
       Select Case SwitchMode
          Case 0
-            Dim flg As Boolean = False
+            Dim launch As Boolean = False
             If PictureBox1.Left <= SizeMin Then
                ' The step is Left + 1, so the box moves to 2 * Left + 1 each tick. With SizeMin 90
                ' it goes 0, 1, 3, 7, 15, 31, 63 and then stops at 90, so the return speeds up as
@@ -111,17 +111,17 @@ Public Class Switch1
                   PictureBox1.Left = SizeMin
                End If
 
-               flg = False
+               launch = False
             Else
                ' The step is Width - Left + 1, so the box moves to 2 * Left - Width - 1. With
                ' Width 121 and SizeMin 90, it goes 110, 98 and then stops at 90 instead of 74.
-               ' Only a release beyond SizeMin sets flg and launches.
+               ' Only a release beyond SizeMin sets launch, which starts the command.
                If PictureBox1.Left - ((Me.Width - SizeMin) - (PictureBox1.Left - SizeMin) + 1) > SizeMin Then
                   PictureBox1.Left = PictureBox1.Left - ((Me.Width - SizeMin) - (PictureBox1.Left - SizeMin) + 1)
                Else
                   PictureBox1.Left = SizeMin
                End If
-               flg = True
+               launch = True
             End If
 
             If PictureBox1.Left = SizeMin Then
@@ -129,7 +129,7 @@ Public Class Switch1
                Timer1.Enabled = False
                SlideMode = ""
 
-               If flg Then
+               If launch Then
                   Try
                      If Split(CmdRec(Me.Tag), ",")(1) <> "" Then
                         ' ViewSwitch hides or shows every other tab; ViewFlg True means they are
@@ -159,7 +159,7 @@ Public Class Switch1
                            Dim p As New System.Diagnostics.Process()
 
                            ' 起動するファイルのパスを指定する
-                           p.StartInfo.FileName = (Split(CmdRec(Me.Tag), ",")(1))
+                           p.StartInfo.FileName = Split(CmdRec(Me.Tag), ",")(1)
 
                            ' アプリケーションを起動する
                            p.Start()
@@ -191,7 +191,7 @@ Public Class Switch1
    End Sub
 
    '横スライドのマウスの押下（元からスルーで動く）
-   Private Sub Ex_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+   Private Sub Ev_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
       If e.Button = Windows.Forms.MouseButtons.Left Then
          ' 左ドラッグする
          msx = e.X
@@ -207,7 +207,7 @@ Public Class Switch1
 
    '横スライドのマウスの移動（微妙に動かないとスルーで動く）
    Private Sub Ev_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
-      Dim tmpFlg As Boolean = False
+      Dim snapped As Boolean = False
       Select Case SwitchMode
          Case 0
 
@@ -230,21 +230,21 @@ Public Class Switch1
                                  ' overlap.
                                  If Math.Abs(My.Application.OpenForms(I).Top + My.Application.OpenForms(I).Height - (Me.Top - (msy - e.Y))) < 15 Then
                                     Me.Top = My.Application.OpenForms(I).Top + My.Application.OpenForms(I).Height - 1
-                                    tmpFlg = True
+                                    snapped = True
                                     Exit For
                                  End If
                                  ' Within 15 px of another tab's top, snap above it with 1 px
                                  ' overlap.
                                  If Math.Abs(My.Application.OpenForms(I).Top - ((Me.Top - (msy - e.Y)) + Me.Height)) < 15 Then
                                     Me.Top = My.Application.OpenForms(I).Top - Me.Height + 1
-                                    tmpFlg = True
+                                    snapped = True
                                     Exit For
                                  End If
                               End If
                            End If
                         End If
                      Next
-                     If tmpFlg = False Then
+                     If snapped = False Then
                         Me.Top = Me.Top - (msy - e.Y)
                      End If
                      SlideMode = "MOVE_V"
@@ -325,12 +325,12 @@ Public Class Switch1
       Edit.idx = Me.Tag
       Edit.ShowDialog()
 
-      Dim temp_str() As String = Split(CmdRec(Me.Tag), ",")
-      Me.Text = "SLLC(" & temp_str(0) & ")"
-      Me.lbl_Title.Text = temp_str(0)
+      Dim TmpCmdRec() As String = Split(CmdRec(Me.Tag), ",")
+      Me.Text = "SLLC(" & TmpCmdRec(0) & ")"
+      Me.lbl_Title.Text = TmpCmdRec(0)
       Me.PicIcon.Image = getIcon(Split(CmdRec(Me.Tag), ",")(1))
       ' Field 4 picks skin 0 to 3; other values keep the current image.
-      Select Case temp_str(4)
+      Select Case TmpCmdRec(4)
          Case 0
             Me.PictureBox1.Image = Me.PicType1.Image
          Case 1
@@ -353,7 +353,7 @@ Public Class Switch1
       End If
    End Sub
 
-   Private Sub Ex_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lbl_Title.DragDrop
+   Private Sub Ev_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lbl_Title.DragDrop
       Dim file As String = ""
       Dim TmpCmdRec() As String = Split(CmdRec(Me.Tag), ",")
       If e.Data.GetDataPresent(DataFormats.FileDrop) Then
@@ -395,20 +395,20 @@ Public Class Switch1
    End Sub
 
    Private Sub ContextMenuStrip1_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
-      Dim LauchCnt As Integer = 0
+      Dim LaunchCnt As Integer = 0
       For I As Integer = 0 To CmdRec.Count - 1
          If CmdRec(I) <> "" Then
-            LauchCnt += 1
+            LaunchCnt += 1
          End If
       Next
       ' Delete needs at least two non-empty records, so the last tab cannot be removed. Add is
       ' disabled once LimitCnt is reached.
-      If LauchCnt >= 2 Then
+      If LaunchCnt >= 2 Then
          Me.DeleteLauncherToolStripMenuItem.Enabled = True
       Else
          Me.DeleteLauncherToolStripMenuItem.Enabled = False
       End If
-      If LauchCnt >= Switch1.LimitCnt Then
+      If LaunchCnt >= Switch1.LimitCnt Then
          Me.AddLauncherToolStripMenuItem.Enabled = False
       Else
          Me.AddLauncherToolStripMenuItem.Enabled = True
@@ -431,18 +431,18 @@ Public Class Switch1
 
    Private Sub MyDocumentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyDocumentsToolStripMenuItem.Click
       ReDim Preserve CmdRec(CmdRec.Count)
-      Call NewLauncher(CmdRec.Count - 1, "My Documents", "" & My.Computer.FileSystem.SpecialDirectories.MyDocuments)
+      Call NewLauncher(CmdRec.Count - 1, "My Documents", My.Computer.FileSystem.SpecialDirectories.MyDocuments)
    End Sub
 
 
    Private Sub MyPicturesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyPicturesToolStripMenuItem.Click
       ReDim Preserve CmdRec(CmdRec.Count)
-      Call NewLauncher(CmdRec.Count - 1, "My Pictures", "" & My.Computer.FileSystem.SpecialDirectories.MyPictures)
+      Call NewLauncher(CmdRec.Count - 1, "My Pictures", My.Computer.FileSystem.SpecialDirectories.MyPictures)
    End Sub
 
    Private Sub MyMusicToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyMusicToolStripMenuItem.Click
       ReDim Preserve CmdRec(CmdRec.Count)
-      Call NewLauncher(CmdRec.Count - 1, "My Music", "" & My.Computer.FileSystem.SpecialDirectories.MyMusic)
+      Call NewLauncher(CmdRec.Count - 1, "My Music", My.Computer.FileSystem.SpecialDirectories.MyMusic)
    End Sub
 
    Private Sub MyVideosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyVideosToolStripMenuItem.Click
@@ -469,12 +469,12 @@ Public Class Switch1
 
    Private Sub ProgramsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgramsToolStripMenuItem.Click
       ReDim Preserve CmdRec(CmdRec.Count)
-      Call NewLauncher(CmdRec.Count - 1, "Programs", "" & My.Computer.FileSystem.SpecialDirectories.Programs)
+      Call NewLauncher(CmdRec.Count - 1, "Programs", My.Computer.FileSystem.SpecialDirectories.Programs)
    End Sub
 
    Private Sub ProgramFilesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgramFilesToolStripMenuItem.Click
       ReDim Preserve CmdRec(CmdRec.Count)
-      Call NewLauncher(CmdRec.Count - 1, "Program Files", "" & My.Computer.FileSystem.SpecialDirectories.ProgramFiles)
+      Call NewLauncher(CmdRec.Count - 1, "Program Files", My.Computer.FileSystem.SpecialDirectories.ProgramFiles)
    End Sub
 
    Private Sub ViewSwitchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewSwitchToolStripMenuItem.Click
@@ -513,9 +513,9 @@ Public Class Switch1
          For I As Integer = 0 To (My.Application.OpenForms.Count - 1)
             If Microsoft.VisualBasic.Left(My.Application.OpenForms(I).Text, 4) = "SLLC" Then
                If My.Application.OpenForms(I).Tag <> Me.Tag Then
-                  If Math.Abs(My.Application.OpenForms(I).Top() - ChkTop) < Me.Height - 2 Then
+                  If Math.Abs(My.Application.OpenForms(I).Top - ChkTop) < Me.Height - 2 Then
                      chkTarget = True
-                     If My.Application.OpenForms(I).Top() - ChkTop < 0 Then
+                     If My.Application.OpenForms(I).Top - ChkTop < 0 Then
                         ' Overlapping tabs are pushed half a tab height apart: down if the other
                         ' tab is above, up otherwise. With Height 31 and saved top 200, the 15.5
                         ' offset gives 215.5, which rounds to 216 on assignment to Integer.
@@ -573,24 +573,24 @@ Public Class Switch1
    '一括保存処理
    Private Sub SaveTopALL()
       Dim idx As Integer
-      Dim tmpCmnRec() As String
+      Dim TmpCmdRec() As String
       For I As Integer = 0 To (My.Application.OpenForms.Count - 1)
          If Microsoft.VisualBasic.Left(My.Application.OpenForms(I).Text, 4) = "SLLC" Then
             idx = My.Application.OpenForms(I).Tag
-            tmpCmnRec = Split(CmdRec(idx) & ",,,,", ",")
+            TmpCmdRec = Split(CmdRec(idx) & ",,,,", ",")
             If Screen.PrimaryScreen.WorkingArea.Width > Screen.PrimaryScreen.WorkingArea.Height Then
                ' If the other orientation's field holds exactly Width * 0.7 as text, it is
                ' replaced by this top scaled by width/height. On a 1920x1040 area the marker is
                ' 1344, and top 300 becomes about 553.8.
-               If tmpCmnRec(3).Trim() = Trim(Screen.PrimaryScreen.WorkingArea.Width * 0.7) Then
-                  tmpCmnRec(3) = Trim((My.Application.OpenForms(I).Top * (Screen.PrimaryScreen.WorkingArea.Width / Screen.PrimaryScreen.WorkingArea.Height)))
+               If TmpCmdRec(3).Trim() = Trim(Screen.PrimaryScreen.WorkingArea.Width * 0.7) Then
+                  TmpCmdRec(3) = Trim(My.Application.OpenForms(I).Top * (Screen.PrimaryScreen.WorkingArea.Width / Screen.PrimaryScreen.WorkingArea.Height))
                End If
-               CmdRec(idx) = tmpCmnRec(0) & "," & tmpCmnRec(1) & "," & My.Application.OpenForms(I).Top.ToString & "," & tmpCmnRec(3) & "," & tmpCmnRec(4)
+               CmdRec(idx) = TmpCmdRec(0) & "," & TmpCmdRec(1) & "," & My.Application.OpenForms(I).Top.ToString & "," & TmpCmdRec(3) & "," & TmpCmdRec(4)
             Else
-               If tmpCmnRec(2).Trim() = Trim(Screen.PrimaryScreen.WorkingArea.Width * 0.7) Then
-                  tmpCmnRec(2) = Trim((My.Application.OpenForms(I).Top * (Screen.PrimaryScreen.WorkingArea.Width / Screen.PrimaryScreen.WorkingArea.Height)))
+               If TmpCmdRec(2).Trim() = Trim(Screen.PrimaryScreen.WorkingArea.Width * 0.7) Then
+                  TmpCmdRec(2) = Trim(My.Application.OpenForms(I).Top * (Screen.PrimaryScreen.WorkingArea.Width / Screen.PrimaryScreen.WorkingArea.Height))
                End If
-               CmdRec(idx) = tmpCmnRec(0) & "," & tmpCmnRec(1) & "," & tmpCmnRec(2) & "," & My.Application.OpenForms(I).Top.ToString & "," & tmpCmnRec(4)
+               CmdRec(idx) = TmpCmdRec(0) & "," & TmpCmdRec(1) & "," & TmpCmdRec(2) & "," & My.Application.OpenForms(I).Top.ToString & "," & TmpCmdRec(4)
             End If
 
          End If

@@ -108,7 +108,7 @@ Module UI
 
     ''' <summary>Drags a closed tab's icon left until the tab is fully open, then releases it.</summary>
     Sub SlideOpen(tab As Switch1)
-        Mouse(tab, "Ex_MouseDown", 100, 10)
+        Mouse(tab, "Ev_MouseDown", 100, 10)
         Mouse(tab, "Ev_MouseMove", 60, 10)
         Mouse(tab, "Ev_MouseMove", 0, 10)
         Mouse(tab, "Ev_MouseUp", 0, 10)
@@ -116,7 +116,7 @@ Module UI
 
     ''' <summary>Pushes a closed tab right past its closed spot and releases it, which launches.</summary>
     Sub Launch(tab As Switch1)
-        Mouse(tab, "Ex_MouseDown", 10, 10)
+        Mouse(tab, "Ev_MouseDown", 10, 10)
         Mouse(tab, "Ev_MouseMove", 30, 10)
         Mouse(tab, "Ev_MouseUp", 30, 10)
         Settle(tab)

@@ -47,13 +47,13 @@ Public Class JobTests
         UI.Run(Sub()
                    Dim tab = StartWith("Mail,/bin/true,100,110,0")(0)
                    Dim closed = tab.PictureBox1.Left
-                   Mouse(tab, "Ex_MouseDown", 100, 10)
+                   Mouse(tab, "Ev_MouseDown", 100, 10)
                    Mouse(tab, "Ev_MouseMove", 60, 10)
                    Assert.Equal(closed - 40, tab.PictureBox1.Left)
                    Mouse(tab, "Ev_MouseMove", 0, 10)
                    Assert.Equal(0, tab.PictureBox1.Left)
                    ' Released part-way: Timer1 eases it back and saves the top in the landscape field.
-                   Mouse(tab, "Ex_MouseDown", 10, 10)
+                   Mouse(tab, "Ev_MouseDown", 10, 10)
                    Mouse(tab, "Ev_MouseMove", 50, 10)
                    Assert.Equal(40, tab.PictureBox1.Left)
                    tab.Top = 150
@@ -110,7 +110,7 @@ Public Class JobTests
                    Dim tabs = StartWith("A,/bin/true,100,110,0", "B,/bin/true,300," & Area.Width * 0.7 & ",0")
                    Dim a = tabs(0), b = tabs(1)
                    SlideOpen(b)
-                   Mouse(b, "Ex_MouseDown", 0, 10)
+                   Mouse(b, "Ev_MouseDown", 0, 10)
                    Mouse(b, "Ev_MouseMove", 0, -90)
                    Assert.Equal(200, b.Top)
                    Mouse(b, "Ev_MouseMove", 0, -50)
@@ -218,15 +218,15 @@ Public Class JobTests
         UI.Run(Sub()
                    Dim tab = StartWith("View,ViewSwitch,100,110,0")(0)
                    Dim file = GetType(JobTests).Assembly.Location
-                   Fire(tab, "Ex_DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
+                   Fire(tab, "Ev_DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
                    Assert.Equal(IO.Path.GetFileName(file) & "," & file & ",100,110,0", CmdRec(0))
                    Assert.Equal("SLLC(" & IO.Path.GetFileName(file) & ")", tab.Text)
                    Assert.True(SameImage(Question(), tab.PicIcon.Image))
-                   Fire(tab, "Ex_DragDrop", New DragEventArgs(New DataObject(DataFormats.Text, "https://example.org/news/"), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
+                   Fire(tab, "Ev_DragDrop", New DragEventArgs(New DataObject(DataFormats.Text, "https://example.org/news/"), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
                    Assert.Equal("example.org,https://example.org/news/,100,110,0", CmdRec(0))
                    Assert.Equal("example.org", tab.lbl_Title.Text)
                    ' Text that is no URL becomes both the command and the title.
-                   Fire(tab, "Ex_DragDrop", New DragEventArgs(New DataObject(DataFormats.Text, "notes"), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
+                   Fire(tab, "Ev_DragDrop", New DragEventArgs(New DataObject(DataFormats.Text, "notes"), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
                    Assert.Equal("notes,notes,100,110,0", CmdRec(0))
                End Sub)
     End Sub
@@ -277,7 +277,7 @@ Public Class JobTests
                    Assert.Equal(info.Title, about.ApplicationTitle.Text)
                    Assert.Equal(String.Format("バージョン {0}.{1:00}", info.Version.Major, info.Version.Minor), about.Version.Text)
                    Assert.Equal(info.Copyright, about.Copyright.Text)
-                   Assert.Equal(info.CompanyName, about.Campany.Text)
+                   Assert.Equal(info.CompanyName, about.Company.Text)
                    Assert.False(about.Visible)
                End Sub)
     End Sub
