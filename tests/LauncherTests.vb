@@ -1,14 +1,14 @@
 Imports Xunit
 Imports SlideLauncherTouchFree.My
 
-Public Class JobTests
+Public Class LauncherTests
 
     Private Shared Function Area() As Rectangle
         Return Screen.PrimaryScreen.WorkingArea
     End Function
 
     <Fact>
-    Sub Job01_Start_opens_one_tab_per_saved_launcher_or_a_first_one()
+    Sub Start_opens_one_tab_per_saved_launcher_or_a_first_one()
         UI.Run(Sub()
                    Dim tabs = StartWith("Mail,/bin/true,100,110,1", "Web,/bin/false,300,310,0")
                    Assert.Equal(2, tabs.Count)
@@ -43,7 +43,7 @@ Public Class JobTests
     End Function
 
     <Fact>
-    Sub Job02_a_tab_follows_the_pointer_opens_and_eases_back_saving_its_top()
+    Sub a_tab_follows_the_pointer_opens_and_eases_back_saving_its_top()
         UI.Run(Sub()
                    Dim tab = StartWith("Mail,/bin/true,100,110,0")(0)
                    Dim closed = tab.PictureBox1.Left
@@ -66,7 +66,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job03_a_release_past_the_closed_spot_starts_the_command_or_shows_the_error()
+    Sub a_release_past_the_closed_spot_starts_the_command_or_shows_the_error()
         Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
         Dim script = IO.Path.Combine(dir, "run.sh")
         IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "touch " & dir & "/started" & vbLf)
@@ -87,7 +87,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job04_ViewSwitch_hides_and_shows_the_other_tabs()
+    Sub ViewSwitch_hides_and_shows_the_other_tabs()
         UI.Run(Sub()
                    Dim tabs = StartWith("Mail,/bin/true,100,110,0", "View,ViewSwitch,300,310,0")
                    Launch(tabs(1))
@@ -105,7 +105,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job05_an_open_tab_moves_snaps_below_and_above_a_resting_tab_and_saves_all_tops()
+    Sub an_open_tab_moves_snaps_below_and_above_a_resting_tab_and_saves_all_tops()
         UI.Run(Sub()
                    Dim tabs = StartWith("A,/bin/true,100,110,0", "B,/bin/true,300," & Area.Width * 0.7 & ",0")
                    Dim a = tabs(0), b = tabs(1)
@@ -127,7 +127,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job06_timers_push_overlapping_tabs_apart_and_bring_tabs_back()
+    Sub timers_push_overlapping_tabs_apart_and_bring_tabs_back()
         UI.Run(Sub()
                    Dim tabs = StartWith("A,/bin/true,300,110,0", "B,/bin/true,310,110,0")
                    tabs.ForEach(Sub(t) t.Timer3.Enabled = False)
@@ -155,7 +155,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job07_Add_opens_a_new_launcher_and_a_missing_Videos_folder_is_reported()
+    Sub Add_opens_a_new_launcher_and_a_missing_Videos_folder_is_reported()
         UI.Run(Sub()
                    Dim tab = StartWith("Mail,/bin/true,100,110,0")(0)
                    tab.NewLauncherToolStripMenuItem.PerformClick()
@@ -172,7 +172,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job07_08_the_menu_offers_Delete_from_two_launchers_and_Add_below_five()
+    Sub the_menu_offers_Delete_from_two_launchers_and_Add_below_five()
         UI.Run(Sub()
                    Dim tab = StartWith("Mail,/bin/true,100,110,0")(0)
                    Fire(tab, "ContextMenuStrip1_Opening", New ComponentModel.CancelEventArgs())
@@ -186,7 +186,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job08_Delete_closes_the_tab_and_the_next_save_renumbers_the_rest()
+    Sub Delete_closes_the_tab_and_the_next_save_renumbers_the_rest()
         UI.Run(Sub()
                    Dim tabs = StartWith("Mail,/bin/true,100,110,0", "Web,/bin/false,300,310,0")
                    tabs(0).DeleteLauncherToolStripMenuItem.PerformClick()
@@ -199,7 +199,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job10_Cancel_closes_the_menu_and_slides_the_tab_back()
+    Sub Cancel_closes_the_menu_and_slides_the_tab_back()
         UI.Run(Sub()
                    Dim tab = StartWith("Mail,/bin/true,100,110,0")(0)
                    Dim closed = tab.PictureBox1.Left
@@ -214,10 +214,10 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job11_a_dropped_file_or_URL_becomes_the_command_and_title()
+    Sub a_dropped_file_or_URL_becomes_the_command_and_title()
         UI.Run(Sub()
                    Dim tab = StartWith("View,ViewSwitch,100,110,0")(0)
-                   Dim file = GetType(JobTests).Assembly.Location
+                   Dim file = GetType(LauncherTests).Assembly.Location
                    Fire(tab, "Ev_DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.Link, DragDropEffects.Link))
                    Assert.Equal(IO.Path.GetFileName(file) & "," & file & ",100,110,0", CmdRec(0))
                    Assert.Equal("SLLC(" & IO.Path.GetFileName(file) & ")", tab.Text)
@@ -232,7 +232,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job12_launchers_are_saved_without_empty_slots_and_read_back()
+    Sub launchers_are_saved_without_empty_slots_and_read_back()
         UI.Run(Sub()
                    CmdRec = {"", "A,/bin/true,100,110,0", "", "B,/bin/true,300,310,0"}
                    SettingSave()
@@ -252,7 +252,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job13_Version_shows_the_About_box_once_loading_is_done()
+    Sub Version_shows_the_About_box_once_loading_is_done()
         UI.Run(Sub()
                    Dim main = MyProject.Forms.MainForm
                    main.Show()
@@ -283,18 +283,18 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job15_the_tab_icon_follows_the_command()
+    Sub the_tab_icon_follows_the_command()
         UI.Run(Sub()
                    Assert.True(SameImage(Global.SlideLauncherTouchFree.My.Resources.IconView, getIcon("ViewSwitch")))
                    Assert.True(SameImage(Question(), getIcon("")))
-                   Assert.True(SameImage(Question(), getIcon(GetType(JobTests).Assembly.Location)))
+                   Assert.True(SameImage(Question(), getIcon(GetType(LauncherTests).Assembly.Location)))
                    ' A share whose host does not resolve gives the exclamation icon.
                    Assert.True(SameImage(SystemIcons.Exclamation.ToBitmap(), getIcon("\\no-such-host.invalid\share\a.exe")))
                End Sub)
     End Sub
 
     <Fact>
-    Sub Job09_Edit_changes_title_command_and_skin_and_Cancel_changes_nothing()
+    Sub Edit_changes_title_command_and_skin_and_Cancel_changes_nothing()
         UI.Run(Sub()
                    Dim tab = StartWith("Mail,/bin/true,100,110,0")(0)
                    Dim shown = ""
@@ -325,7 +325,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Sub Job14_Exit_closes_the_program_and_takes_the_tray_icon_away()
+    Sub Exit_closes_the_program_and_takes_the_tray_icon_away()
         UI.Run(Sub()
                    Dim main = MyProject.Forms.MainForm
                    main.Show()
